@@ -263,7 +263,7 @@ Public Class Send
         Return String.Join(vbLf, lines)
     End Function
 
-    ''' <summary>A line a job of the account sent between the two dates: id, send date, sender, recipients, text, data, types and, withStatus, the status.</summary>
+    ''' <summary>A line a job of the account whose send date lies between the two dates: id, send date, sender, recipients, text, data, types and, withStatus, the status.</summary>
     <MethodImpl(MethodImplOptions.Synchronized)>
     Private Shared Function ListJobs(ByVal account As Account, ByVal startText As String, ByVal endText As String, ByVal separator As String, ByVal jobId As String, ByVal withStatus As Boolean) As String
         Dim first, last As Date
