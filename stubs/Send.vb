@@ -211,11 +211,12 @@ Public Class Send
         Return account
     End Function
 
+    ''' <summary>Stamps the message in whole seconds, as replies show it, so that it is not "after" its own shown time.</summary>
     Private Shared Sub Deliver(ByVal job As Job)
         job.Status = "sent"
         For Each number As String In job.Recipients
             For Each other As Account In accounts.Values
-                If other.Number = number Then other.Inbox.Add(New Message With {.Time = Date.Now, .Sender = job.Sender, .Text = If(job.Text <> "", job.Text, job.Data)})
+                If other.Number = number Then other.Inbox.Add(New Message With {.Time = New Date((Date.Now.Ticks \ TimeSpan.TicksPerSecond) * TimeSpan.TicksPerSecond), .Sender = job.Sender, .Text = If(job.Text <> "", job.Text, job.Data)})
             Next
         Next
     End Sub

@@ -115,6 +115,8 @@ Public Class ServiceTests
             Assert.Contains(";" & Alice & ";" & tag & " first", inbox)
         Next
         Assert.DoesNotContain(tag, client.RecivedSMS("bob", "bob-pw", Stamp(Date.Now.AddMinutes(1))))
+        Dim shown As String = client.RecivedSMS("bob", "bob-pw", since).Split(vbLf(0)).Last(Function(l) l.Contains(tag & " first")).Split(";"c)(0)
+        Assert.DoesNotContain(tag & " first", client.RecivedSMS2("bob", "bob-pw", shown))
         Assert.DoesNotContain(tag, client.GetRecivedSMS("bob", "bob-pw", Stamp(Date.Today.AddDays(-1))))
         Assert.Contains(tag & " first", client.GetNewRecivedSMS("bob", "bob-pw"))
         JobId(client.SendSimpleSMS2("alice", "alice-pw", Bob, tag & " second"))
