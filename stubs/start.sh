@@ -6,7 +6,7 @@ set -euo pipefail
 here=$(cd "$(dirname "$0")" && pwd)
 url=http://localhost:8080/Send.asmx
 run=$here/run
-stop="kill \$(cat $run/fastcgi.pid $run/nginx.pid)"
+stop="kill \$(cat '$run/fastcgi.pid' '$run/nginx.pid')"
 if ! curl -sf -o /dev/null "$url"; then
   dotnet build "$here" -nologo -v q
   mkdir -p "$run"
@@ -14,8 +14,8 @@ if ! curl -sf -o /dev/null "$url"; then
   nohup fastcgi-mono-server4 /applications=/:"$here" /socket=tcp:127.0.0.1:9000 > "$run/fastcgi.log" 2>&1 &
   echo $! > "$run/fastcgi.pid"
   cat > "$run/nginx.conf" <<CONF
-pid $run/nginx.pid;
-error_log $run/nginx.log;
+pid "$run/nginx.pid";
+error_log "$run/nginx.log";
 events {}
 http {
   access_log off;
@@ -25,7 +25,7 @@ http {
       fastcgi_pass 127.0.0.1:9000;
       include /etc/nginx/fastcgi_params;
       fastcgi_param PATH_INFO "";
-      fastcgi_param SCRIPT_FILENAME $here\$fastcgi_script_name;
+      fastcgi_param SCRIPT_FILENAME "$here\$fastcgi_script_name";
     }
   }
 }
